@@ -1,0 +1,123 @@
+Public Class frmMain
+
+#Region "Variable Definitions"
+
+#End Region
+
+#Region "Subroutines and Functions"
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler btnGO.Click, AddressOf btnGO_Click
+    End Sub
+
+    Private Sub btnSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSource.Click
+        fldSource.ShowDialog()
+        lblSource.Text = fldSource.SelectedPath
+    End Sub
+
+    Private Sub btnDestination_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDestination.Click
+        fldDestination.ShowDialog()
+
+        lblDestination.Text = fldDestination.SelectedPath
+
+    End Sub
+
+    Private Sub lnkLORVAVEX_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLORVAVEX.LinkClicked
+
+        Process.Start("http://www.calbera.example")
+
+    End Sub
+
+    ''' <summary>
+    ''' Paths come from the dialogs' SelectedPath, not the labels; only the top folder is searched,
+    ''' with txtFilter as the pattern.
+    ''' </summary>
+    Public Sub LoopFiles()
+
+
+        Dim dirMain As New System.IO.DirectoryInfo(fldSource.SelectedPath)
+        Dim FilesInDir() As System.IO.FileInfo = dirMain.GetFiles(txtFilter.Text)
+        Dim strFile As System.IO.FileInfo
+        Dim strNew As String
+
+        For Each strFile In FilesInDir
+            strNew = GetFileContents(strFile.FullName)
+
+            ' Replace is case-sensitive and replaces every occurrence.
+            strNew = Replace(strNew, txtSearch.Text, txtReplace.Text)
+
+
+            ' Output keeps the source name, so picking the source folder as destination overwrites
+            ' the originals.
+            SaveTextToFile(strNew, fldDestination.SelectedPath + "\" + strFile.Name)
+
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' On a read error this returns Nothing and puts the message in ErrInfo.
+    ''' </summary>
+    Public Function GetFileContents(ByVal FullPath As String, _
+Optional ByRef ErrInfo As String = "") As String
+
+        ' opens a text file and returns it as a string
+
+        Dim strContents As String
+        Dim objReader As IO.StreamReader
+
+        Try
+
+            objReader = New IO.StreamReader(FullPath)
+            strContents = objReader.ReadToEnd()
+            objReader.Close()
+            Return strContents
+
+        Catch Ex As Exception
+
+            ErrInfo = Ex.Message
+
+        End Try
+
+        Return Nothing
+
+    End Function
+
+    ''' <summary>
+    ''' ErrInfo is ByVal, so callers see failure only as False; the message goes to a box.
+    ''' </summary>
+    Public Function SaveTextToFile(ByVal strData As String, _
+              ByVal FullPath As String, _
+              Optional ByVal ErrInfo As String = "") As Boolean
+
+        Dim bAns As Boolean = False
+        Dim objReader As System.IO.StreamWriter
+        Try
+
+            If System.IO.File.Exists(FullPath) Then
+                System.IO.File.Delete(FullPath)
+            End If
+
+            ' StreamWriter writes UTF-8 whatever the source encoding was.
+            objReader = New System.IO.StreamWriter(FullPath)
+            objReader.Write(strData)
+            objReader.Close()
+            bAns = True
+
+        Catch Ex As Exception
+
+            ErrInfo = Ex.Message
+            MsgBox(ErrInfo)
+        End Try
+
+        Return bAns
+
+    End Function
+
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+#End Region
+End Class
