@@ -23,6 +23,10 @@ Public Class frmMain
 
     End Sub
 
+    Private Sub btnGO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        LoopFiles()
+    End Sub
+
     Private Sub lnkLORVAVEX_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLORVAVEX.LinkClicked
 
         Process.Start("http://www.calbera.example")
