@@ -44,9 +44,16 @@ Public Class frmMain
         Dim FilesInDir() As System.IO.FileInfo = dirMain.GetFiles(txtFilter.Text)
         Dim strFile As System.IO.FileInfo
         Dim strNew As String
+        Dim strErr As String = ""
 
         For Each strFile In FilesInDir
-            strNew = GetFileContents(strFile.FullName)
+            strNew = GetFileContents(strFile.FullName, strErr)
+
+            ' A file that can't be read is reported and skipped, so no empty copy replaces it.
+            If strNew Is Nothing Then
+                MsgBox(strErr)
+                Continue For
+            End If
 
             ' Replace is case-sensitive and replaces every occurrence.
             strNew = Replace(strNew, txtSearch.Text, txtReplace.Text)
@@ -73,8 +80,14 @@ Optional ByRef ErrInfo As String = "") As String
 
         Try
 
-            objReader = New IO.StreamReader(FullPath)
-            strContents = objReader.ReadToEnd()
+            objReader = New IO.StreamReader(FullPath, New System.Text.UTF8Encoding(False, True))
+            Try
+                strContents = objReader.ReadToEnd()
+            Catch Ex As System.Text.DecoderFallbackException
+                ' not UTF-8: read it in the system's legacy code page
+                objReader.Close()
+                strContents = IO.File.ReadAllText(FullPath, System.Text.Encoding.Default)
+            End Try
             objReader.Close()
             Return strContents
 
@@ -105,8 +118,11 @@ Optional ByRef ErrInfo As String = "") As String
 
             ' StreamWriter writes UTF-8 whatever the source encoding was.
             objReader = New System.IO.StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            Try
+                objReader.Write(strData)
+            Finally
+                objReader.Close()
+            End Try
             bAns = True
 
         Catch Ex As Exception

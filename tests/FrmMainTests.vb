@@ -49,18 +49,23 @@ Public Class FrmMainTests
         File.WriteAllText(Path.Combine(source, "a.txt"), "cat Cat cat")
         File.WriteAllText(Path.Combine(source, "b.txt"), "concat")
         File.WriteAllText(Path.Combine(source, "c.log"), "cat")
-        Using form As New SSR.frmMain()
+        File.WriteAllText(Path.Combine(source, "d.txt"), "cat")
+        Using form As New SSR.frmMain(), locked As New FileStream(Path.Combine(source, "d.txt"), FileMode.Open, FileAccess.Read, FileShare.None)
             form.Show()
             form.txtSearch.Text = "cat"
             form.txtReplace.Text = "dog"
             form.txtFilter.Text = "*.txt"
             form.fldSource.SelectedPath = source
             form.fldDestination.SelectedPath = target
+            CloseWindowWhenOpen(2)
             form.btnGO.PerformClick()
         End Using
         Assert.Equal("dog Cat dog", File.ReadAllText(Path.Combine(target, "a.txt")))
         Assert.Equal("condog", File.ReadAllText(Path.Combine(target, "b.txt")))
         Assert.False(File.Exists(Path.Combine(target, "c.log")))
+        ' the unreadable d.txt gets a box and no empty copy
+        Assert.NotNull(ClosedTitle)
+        Assert.False(File.Exists(Path.Combine(target, "d.txt")))
     End Sub
 
     <Fact>
