@@ -109,7 +109,7 @@ Optional ByRef ErrInfo As String = "") As String
               Optional ByVal ErrInfo As String = "") As Boolean
 
         Dim bAns As Boolean = False
-        Dim objReader As System.IO.StreamWriter
+        Dim objWriter As System.IO.StreamWriter
         Try
 
             If System.IO.File.Exists(FullPath) Then
@@ -117,11 +117,11 @@ Optional ByRef ErrInfo As String = "") As String
             End If
 
             ' StreamWriter writes UTF-8 whatever the source encoding was.
-            objReader = New System.IO.StreamWriter(FullPath)
+            objWriter = New System.IO.StreamWriter(FullPath)
             Try
-                objReader.Write(strData)
+                objWriter.Write(strData)
             Finally
-                objReader.Close()
+                objWriter.Close()
             End Try
             bAns = True
 
