@@ -42,12 +42,12 @@ Public Class frmMain
 
         Dim dirMain As New System.IO.DirectoryInfo(fldSource.SelectedPath)
         Dim FilesInDir() As System.IO.FileInfo = dirMain.GetFiles(txtFilter.Text)
-        Dim strFile As System.IO.FileInfo
+        Dim objFile As System.IO.FileInfo
         Dim strNew As String
         Dim strErr As String = ""
 
-        For Each strFile In FilesInDir
-            strNew = GetFileContents(strFile.FullName, strErr)
+        For Each objFile In FilesInDir
+            strNew = GetFileContents(objFile.FullName, strErr)
 
             ' A file that can't be read is reported and skipped, so no empty copy replaces it.
             If strNew Is Nothing Then
@@ -61,7 +61,7 @@ Public Class frmMain
 
             ' Output keeps the source name, so picking the source folder as destination overwrites
             ' the originals.
-            SaveTextToFile(strNew, fldDestination.SelectedPath + "\" + strFile.Name)
+            SaveTextToFile(strNew, fldDestination.SelectedPath + "\" + objFile.Name)
 
         Next
 
