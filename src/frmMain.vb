@@ -85,10 +85,10 @@ Optional ByRef ErrInfo As String = "") As String
                 strContents = objReader.ReadToEnd()
             Catch Ex As System.Text.DecoderFallbackException
                 ' not UTF-8: read it in the system's legacy code page
-                objReader.Close()
                 strContents = IO.File.ReadAllText(FullPath, System.Text.Encoding.Default)
+            Finally
+                objReader.Close()
             End Try
-            objReader.Close()
             Return strContents
 
         Catch Ex As Exception
